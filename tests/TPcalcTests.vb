@@ -1,0 +1,102 @@
+Imports System.Windows.Forms
+Imports Xunit
+
+' Each test drives the form as a user would: it shows TPcalc, types into controls found by name,
+' clicks with PerformClick and reads the result label.
+Public Class TPcalcTests
+    Implements IDisposable
+
+    Private ReadOnly Form As New TPcalc()
+
+    Public Sub New()
+        Form.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Form.Dispose()
+    End Sub
+
+    Private Function Find(name As String) As Control
+        Return Form.Controls.Find(name, True)(0)
+    End Function
+
+    Private Sub Type(name As String, text As String)
+        Find(name).Text = text
+    End Sub
+
+    Private Sub Click(name As String)
+        CType(Find(name), Button).PerformClick()
+    End Sub
+
+    ' Clicks while a timer closes the modal MsgBox; returns its message (Mono's message box keeps
+    ' it in msgbox_text), or Nothing when no message box opened.
+    Private Function ClickForMessage(name As String) As String
+        Dim message As String = Nothing
+        Dim timer As New Timer With {.Interval = 200}
+        AddHandler timer.Tick,
+            Sub()
+                For Each open As Form In Application.OpenForms
+                    If open IsNot Form Then
+                        timer.Stop()
+                        message = open.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(open)
+                        open.Close()
+                        Exit For
+                    End If
+                Next
+            End Sub
+        timer.Start()
+        Click(name)
+        timer.Dispose()
+        Return message
+    End Function
+
+    <Fact>
+    Public Sub HitsToOneHundredWithOneWeapon()
+        Type("WeaponDelay", "180")
+        Click("Go")
+        Assert.Equal("19 Hits to 100 TP", Find("Output").Text)
+        CType(Find("Strap"), CheckBox).Checked = True
+        Click("Go")
+        Assert.Equal("20 Hits to 100 TP", Find("Output").Text)
+    End Sub
+
+    <Fact>
+    Public Sub StoreTPFieldAddsItsPercentUntilHidden()
+        Click("Storebutton")
+        Assert.True(Find("Store").Visible)
+        Type("WeaponDelay", "240")
+        Type("Store", "10")
+        Click("Go")
+        Assert.Equal("14 Hits to 100 TP", Find("Output").Text)
+        Click("Storebutton")
+        Assert.False(Find("Store").Visible)
+        Click("Go")
+        Assert.Equal("15 Hits to 100 TP", Find("Output").Text)
+    End Sub
+
+    <Fact>
+    Public Sub DualWieldReducesTheSummedDelay()
+        Click("DualW")
+        Assert.True(Find("DualText").Visible And Find("TraitLevel").Visible And Find("Sarashi").Visible)
+        Type("WeaponDelay", "240")
+        Type("DualText", "240")
+        Type("TraitLevel", "3")
+        Click("Go")
+        Assert.Equal("10 Hits to 100 TP or 5 Attack Rounds", Find("Output").Text)
+    End Sub
+
+    <Fact>
+    Public Sub StoreTPNeededForDesiredHits()
+        CType(Find("Tabs"), TabControl).SelectedIndex = 1
+        Type("HitsNo", "20")
+        Type("Delay2", "240")
+        Click("Go2")
+        Assert.Equal("0 Store TP needed", Find("Out2").Text)
+    End Sub
+
+    <Fact>
+    Public Sub GoWithoutWeaponDelayShowsMessage()
+        Assert.Equal("No Weapon Delay Entered", ClickForMessage("Go"))
+        Assert.Equal("", Find("Output").Text)
+    End Sub
+End Class
