@@ -166,7 +166,7 @@ Partial Class TPcalc
         Me.DualText.Name = "DualText"
         Me.DualText.Size = New System.Drawing.Size(158, 20)
         Me.DualText.TabIndex = 5
-        Me.DualText.Text = "Enter Weapon Delay 2" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10)
+        Me.DualText.Text = "Enter Weapon Delay 2"
         Me.DualText.Visible = False
         '
         'Storebutton

@@ -86,6 +86,15 @@ Public Class TPcalcTests
     End Sub
 
     <Fact>
+    Public Sub DualWieldWithoutSecondDelayUsesTheFirstWeapon()
+        Click("DualW")
+        Type("WeaponDelay", "240")
+        Type("TraitLevel", "0")
+        Click("Go")
+        Assert.Equal("15 Hits to 100 TP or 7.5 Attack Rounds", Find("Output").Text)
+    End Sub
+
+    <Fact>
     Public Sub StoreTPNeededForDesiredHits()
         CType(Find("Tabs"), TabControl).SelectedIndex = 1
         Type("HitsNo", "20")
