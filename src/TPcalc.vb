@@ -152,8 +152,8 @@ Public Class TPcalc
         End If
     End Sub
 
-    Dim TP2 As Integer
-    Dim TP3 As Integer
+    Dim TP2 As Double
+    Dim TP3 As Double
 
     Private Sub Go2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Go2.Click
 

@@ -101,6 +101,9 @@ Public Class TPcalcTests
         Type("Delay2", "240")
         Click("Go2")
         Assert.Equal("0 Store TP needed", Find("Out2").Text)
+        Type("HitsNo", "15")
+        Click("Go2")
+        Assert.Equal("5 Store TP needed", Find("Out2").Text)
     End Sub
 
     <Fact>
