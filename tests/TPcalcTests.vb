@@ -83,6 +83,12 @@ Public Class TPcalcTests
         Type("TraitLevel", "3")
         Click("Go")
         Assert.Equal("10 Hits to 100 TP or 5 Attack Rounds", Find("Output").Text)
+        Type("TraitLevel", "0")
+        For Each gear In {"Sarashi", "Chain", "Koga", "Suppa"}
+            CType(Find(gear), CheckBox).Checked = True
+        Next
+        Click("Go")
+        Assert.Equal("9 Hits to 100 TP or 4.5 Attack Rounds", Find("Output").Text)
     End Sub
 
     <Fact>
@@ -107,8 +113,24 @@ Public Class TPcalcTests
     End Sub
 
     <Fact>
-    Public Sub GoWithoutWeaponDelayShowsMessage()
+    Public Sub EachOtherDelayTierGivesItsStoreTPNeeded()
+        CType(Find("Tabs"), TabControl).SelectedIndex = 1
+        For Each tier In {({"20", "150", "7"}), ({"8", "460", "5"}), ({"7", "500", "6"}), ({"5", "900", "17"})}
+            Type("HitsNo", tier(0))
+            Type("Delay2", tier(1))
+            Click("Go2")
+            Assert.Equal(tier(2) & " Store TP needed", Find("Out2").Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub GoWithMissingInputShowsItsMessage()
         Assert.Equal("No Weapon Delay Entered", ClickForMessage("Go"))
         Assert.Equal("", Find("Output").Text)
+        ' A trait level outside 0 to 4 shows its message, and the calculation carries on.
+        Click("DualW")
+        Type("WeaponDelay", "240")
+        Assert.Equal("Enter Dual Weild Level", ClickForMessage("Go"))
+        Assert.Equal("15 Hits to 100 TP or 7.5 Attack Rounds", Find("Output").Text)
     End Sub
 End Class
