@@ -100,27 +100,27 @@ Public Class TPcalcTests
         Assert.Equal("15 Hits to 100 TP or 7.5 Attack Rounds", Find("Output").Text)
     End Sub
 
+    ' Hits and delay typed on the "Store TP" tab, then Go2; returns the result label.
+    Private Function StoreTPNeeded(hits As String, delay As String) As String
+        CType(Find("Tabs"), TabControl).SelectedIndex = 1
+        Type("HitsNo", hits)
+        Type("Delay2", delay)
+        Click("Go2")
+        Return Find("Out2").Text
+    End Function
+
     <Fact>
     Public Sub StoreTPNeededForDesiredHits()
-        CType(Find("Tabs"), TabControl).SelectedIndex = 1
-        Type("HitsNo", "20")
-        Type("Delay2", "240")
-        Click("Go2")
-        Assert.Equal("0 Store TP needed", Find("Out2").Text)
-        Type("HitsNo", "15")
-        Click("Go2")
-        Assert.Equal("5 Store TP needed", Find("Out2").Text)
+        Assert.Equal("0 Store TP needed", StoreTPNeeded("20", "240"))
+        Assert.Equal("5 Store TP needed", StoreTPNeeded("15", "240"))
     End Sub
 
     <Fact>
     Public Sub EachOtherDelayTierGivesItsStoreTPNeeded()
-        CType(Find("Tabs"), TabControl).SelectedIndex = 1
-        For Each tier In {({"20", "150", "7"}), ({"8", "460", "5"}), ({"7", "500", "6"}), ({"5", "900", "17"})}
-            Type("HitsNo", tier(0))
-            Type("Delay2", tier(1))
-            Click("Go2")
-            Assert.Equal(tier(2) & " Store TP needed", Find("Out2").Text)
-        Next
+        Assert.Equal("7 Store TP needed", StoreTPNeeded("20", "150"))
+        Assert.Equal("5 Store TP needed", StoreTPNeeded("8", "460"))
+        Assert.Equal("6 Store TP needed", StoreTPNeeded("7", "500"))
+        Assert.Equal("17 Store TP needed", StoreTPNeeded("5", "900"))
     End Sub
 
     <Fact>
