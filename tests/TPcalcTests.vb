@@ -1,6 +1,3 @@
-Imports System.Windows.Forms
-Imports Xunit
-
 ' Each test drives the form as a user would: it shows TPcalc, types into controls found by name,
 ' clicks with PerformClick and reads the result label.
 Public Class TPcalcTests
