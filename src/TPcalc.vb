@@ -18,8 +18,8 @@ Public Class TPcalc
     Private Sub Go_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Go.Click
         Dim Value As String
         If Store.Enabled Then
-            ' Store.Text must convert to an Integer or the assignment throws.
-            StoreTP = Store.Text
+            ' Text that is not a number, such as the prompt, counts as 0.
+            StoreTP = Val(Store.Text)
         Else
             StoreTP = 0
         End If
@@ -36,10 +36,10 @@ Public Class TPcalc
                     RedDelay = 25
                 Case Is = "4"
                     RedDelay = 30
-                ' Any other text only shows the message, and the calculation carries on with
-                ' RedDelay as last set.
+                ' Any other text only shows the message, and nothing is worked out.
                 Case Else
                     MsgBox("Enter Dual Weild Level")
+                    Exit Sub
             End Select
             If Sarashi.Checked = True Then
                 RedDelay += 1
@@ -54,7 +54,7 @@ Public Class TPcalc
                 RedDelay += 5
             End If
         End If
-        If DualText.Enabled = True And WeaponDelay.Text <> "Enter Weapon Delay" And DualText.Text <> "Enter Weapon Delay 2" Then
+        If DualText.Enabled = True And IsNumeric(WeaponDelay.Text) And IsNumeric(DualText.Text) Then
             hand1 = WeaponDelay.Text
             hand2 = DualText.Text
             Delay = hand1 + hand2
@@ -63,7 +63,7 @@ Public Class TPcalc
                 ' level 3 gives 480 - 120 = 360.
                 Delay -= (Delay / 100) * RedDelay
             End If
-        ElseIf WeaponDelay.Text <> "Enter Weapon Delay" Then
+        ElseIf IsNumeric(WeaponDelay.Text) Then
             Delay = WeaponDelay.Text
         Else
             MsgBox("No Weapon Delay Entered")
@@ -104,11 +104,11 @@ Public Class TPcalc
 
         ' Truncates base TP to one decimal. Delay 240: 5 + 60 * 6.5 / 270 = 6.444, kept as 6.4.
         TP = Int((calc + ((Delay - Subt) * mult / div)) * 10) / 10
-        ' Store TP adds (1 + StoreTP) percent, so even 0 adds 1%: 6.4 becomes 6.464.
-        TP += (TP / 100) * (1 + StoreTP)
+        ' Store TP adds StoreTP percent: 10 makes 6.4 into 7.04.
+        TP += (TP / 100) * StoreTP
         Hits = 100 / TP
-        ' Rounds down, so 100 / 6.464 = 15.47 reports 15 hits.
-        Hits = Int(Hits)
+        ' Rounds up, as fewer hits fall short of 100 TP: 100 / 6.4 = 15.6 reports 16 hits.
+        Hits = Math.Ceiling(Hits)
         If DualText.Enabled Then
             ' Two hits make one attack round when dual wielding.
             Output.Text = Hits & " Hits to 100 TP or " & Hits / 2 & " Attack Rounds"
@@ -157,6 +157,11 @@ Public Class TPcalc
 
     Private Sub Go2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Go2.Click
 
+        ' With 0 hits or fewer, the loop further down would never reach 100 TP.
+        If Not IsNumeric(HitsNo.Text) Or Not IsNumeric(Delay2.Text) OrElse Val(HitsNo.Text) <= 0 Then
+            MsgBox("Enter Desired Number of Hits and Weapon Delay")
+            Exit Sub
+        End If
         Hits = HitsNo.Text
         Delay = Delay2.Text
         ' StoreTP is a shared field, so it starts again from zero here.

@@ -49,12 +49,12 @@ Public Class TPcalcTests
 
     <Fact>
     Public Sub HitsToOneHundredWithOneWeapon()
-        Type("WeaponDelay", "180")
+        Type("WeaponDelay", "240")
         Click("Go")
-        Assert.Equal("19 Hits to 100 TP", Find("Output").Text)
+        Assert.Equal("16 Hits to 100 TP", Find("Output").Text)
         CType(Find("Strap"), CheckBox).Checked = True
         Click("Go")
-        Assert.Equal("20 Hits to 100 TP", Find("Output").Text)
+        Assert.Equal("17 Hits to 100 TP", Find("Output").Text)
     End Sub
 
     <Fact>
@@ -62,13 +62,16 @@ Public Class TPcalcTests
         Click("Storebutton")
         Assert.True(Find("Store").Visible)
         Type("WeaponDelay", "240")
+        ' The prompt left in the Store TP field counts as 0.
+        Click("Go")
+        Assert.Equal("16 Hits to 100 TP", Find("Output").Text)
         Type("Store", "10")
         Click("Go")
-        Assert.Equal("14 Hits to 100 TP", Find("Output").Text)
+        Assert.Equal("15 Hits to 100 TP", Find("Output").Text)
         Click("Storebutton")
         Assert.False(Find("Store").Visible)
         Click("Go")
-        Assert.Equal("15 Hits to 100 TP", Find("Output").Text)
+        Assert.Equal("16 Hits to 100 TP", Find("Output").Text)
     End Sub
 
     <Fact>
@@ -79,13 +82,13 @@ Public Class TPcalcTests
         Type("DualText", "240")
         Type("TraitLevel", "3")
         Click("Go")
-        Assert.Equal("10 Hits to 100 TP or 5 Attack Rounds", Find("Output").Text)
+        Assert.Equal("11 Hits to 100 TP or 5.5 Attack Rounds", Find("Output").Text)
         Type("TraitLevel", "0")
         For Each gear In {"Sarashi", "Chain", "Koga", "Suppa"}
             CType(Find(gear), CheckBox).Checked = True
         Next
         Click("Go")
-        Assert.Equal("9 Hits to 100 TP or 4.5 Attack Rounds", Find("Output").Text)
+        Assert.Equal("10 Hits to 100 TP or 5 Attack Rounds", Find("Output").Text)
     End Sub
 
     <Fact>
@@ -94,7 +97,10 @@ Public Class TPcalcTests
         Type("WeaponDelay", "240")
         Type("TraitLevel", "0")
         Click("Go")
-        Assert.Equal("15 Hits to 100 TP or 7.5 Attack Rounds", Find("Output").Text)
+        Assert.Equal("16 Hits to 100 TP or 8 Attack Rounds", Find("Output").Text)
+        Type("DualText", "")
+        Click("Go")
+        Assert.Equal("16 Hits to 100 TP or 8 Attack Rounds", Find("Output").Text)
     End Sub
 
     ' Hits and delay typed on the "Store TP" tab, then Go2; returns the result label.
@@ -123,11 +129,15 @@ Public Class TPcalcTests
     <Fact>
     Public Sub GoWithMissingInputShowsItsMessage()
         Assert.Equal("No Weapon Delay Entered", ClickForMessage("Go"))
+        Type("WeaponDelay", "")
+        Assert.Equal("No Weapon Delay Entered", ClickForMessage("Go"))
         Assert.Equal("", Find("Output").Text)
-        ' A trait level outside 0 to 4 shows its message, and the calculation carries on.
+        ' A trait level outside 0 to 4 shows its message, and nothing is worked out.
         Click("DualW")
         Type("WeaponDelay", "240")
         Assert.Equal("Enter Dual Weild Level", ClickForMessage("Go"))
-        Assert.Equal("15 Hits to 100 TP or 7.5 Attack Rounds", Find("Output").Text)
+        Assert.Equal("", Find("Output").Text)
+        CType(Find("Tabs"), TabControl).SelectedIndex = 1
+        Assert.Equal("Enter Desired Number of Hits and Weapon Delay", ClickForMessage("Go2"))
     End Sub
 End Class
