@@ -158,7 +158,7 @@ Public Class TPcalc
     Private Sub Go2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Go2.Click
 
         ' With 0 hits or fewer, the loop further down would never reach 100 TP.
-        If Not IsNumeric(HitsNo.Text) Or Not IsNumeric(Delay2.Text) OrElse Val(HitsNo.Text) <= 0 Then
+        If Not IsNumeric(HitsNo.Text) Or Not IsNumeric(Delay2.Text) Or Val(HitsNo.Text) <= 0 Then
             MsgBox("Enter Desired Number of Hits and Weapon Delay")
             Exit Sub
         End If
