@@ -16,7 +16,6 @@ Public Class TPcalc
     Dim caseh As String
 
     Private Sub Go_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Go.Click
-        Dim Value As String
         If Store.Enabled Then
             ' Text that is not a number, such as the prompt, counts as 0.
             StoreTP = Val(Store.Text)
@@ -24,8 +23,7 @@ Public Class TPcalc
             StoreTP = 0
         End If
         If DualText.Visible Then
-            Value = TraitLevel.Text
-            Select Case Value
+            Select Case TraitLevel.Text
                 Case Is = "0"
                     RedDelay = 0
                 Case Is = "1"
